@@ -15,7 +15,7 @@ Public Class formMainTests
     End Sub
 
     ' Selects the bar (Nothing: none) and double-clicks the schedule; the Meeting Detail dialog that opens
-    ' is handed to handle, which must close it. Returns whether a dialog opened.
+    ' is handed to handle, and closed after if it is still open. Returns whether a dialog opened.
     Private Shared Function DoubleClickBar(main As formMain, bar As TimeBar, handle As Action(Of MeetingDetailDialog)) As Boolean
         Dim opened = False
         main.DbiSchedule1.SelectedTimeBars.Clear()
