@@ -26,6 +26,7 @@ Public Class dbiSchedule
         Dim width = ClientSize.Width - HeaderWidth - 4
         For row = 0 To Items.Count - 1
             For Each bar In Items(row).TimeBars
+                ' A bar learns its schedule here, so that a change of its text repaints it.
                 bar.Owner = Me
                 Dim left = HeaderWidth + CInt((bar.StartTime - first).Ticks / span * width)
                 Dim right = HeaderWidth + CInt((bar.EndTime - first).Ticks / span * width)

@@ -120,13 +120,13 @@ Public Class formMainTests
                 Dim bar = BarsOf(main).First()
                 Dim meeting As MeetingsDB.MeetingsRow = bar.Tag
                 Dim before = {meeting.NumberOfAttendees.ToString(), meeting.MeetingDescription, meeting.MeetingContact, bar.Text}
-                DoubleClickBar(main, bar,
+                Assert.True(DoubleClickBar(main, bar,
                     Sub(dialog)
                         dialog.NumericUpDownAttendees.Value = 1
                         dialog.TextBoxMeetingDescription.Text = "Cancelled edit"
                         dialog.TextBoxMeetingContact.Text = "Nobody"
                         dialog.Cancel_Button.PerformClick()
-                    End Sub)
+                    End Sub))
                 Assert.Equal(before, {meeting.NumberOfAttendees.ToString(), meeting.MeetingDescription, meeting.MeetingContact, bar.Text})
             End Sub)
     End Sub
